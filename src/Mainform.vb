@@ -73,7 +73,7 @@ Public Class Mainform
             Dim Final_File As String = Texture.Convert(Application.StartupPath & "\tmp\" & DataBlock_List.SelectedItem.ToString & ".dds", True, False, False)
 
             Manager.ClearPicturebox(Texturebox)
-            Texturebox.ImageLocation = Final_File
+            Texturebox.ImageLocation = IO.Path.GetFullPath(Final_File)
             txtBlockType.Text = "WE00"
 
         Else
@@ -99,7 +99,7 @@ Public Class Mainform
             Exit Sub
         End If
 
-        Dim Textureimage As New Bitmap(Application.StartupPath & "\tmp\" & DataBlock_List.SelectedItem.ToString & ".bmp")
+        Dim Textureimage As New Bitmap(IO.Path.GetFullPath(Application.StartupPath & "\tmp\" & DataBlock_List.SelectedItem.ToString & ".bmp"))
         Texture.Zoom(Texturebox, Textureimage, TextureZoom.Value, Textureimage.Width, Textureimage.Height)
 
 
@@ -119,7 +119,7 @@ Public Class Mainform
             Exit Sub
         End If
 
-        Dim Textureimage As New Bitmap(Application.StartupPath & "\tmp\" & DataBlock_List.SelectedItem.ToString & ".bmp")
+        Dim Textureimage As New Bitmap(IO.Path.GetFullPath(Application.StartupPath & "\tmp\" & DataBlock_List.SelectedItem.ToString & ".bmp"))
         Texture.Zoom(Texturebox, Textureimage, TextureZoom.Value, Textureimage.Width, Textureimage.Height)
     End Sub
 

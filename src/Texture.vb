@@ -187,12 +187,12 @@ Public Class Texture
                                            ByVal Width As Integer,
                                            ByVal Height As Integer)
 
-        Dim Alpha As New Bitmap(Filepath)
+        Dim Alpha As New Bitmap(Path.GetFullPath(Filepath))
         Dim Beta As New Bitmap(Alpha, Width, Height)
 
-        Beta.Save(Application.StartupPath & _
+        Beta.Save(Path.GetFullPath(Application.StartupPath & _
                   "\tmp\" & _
-                  Path.GetFileNameWithoutExtension(Filepath) & ".png")
+                  Path.GetFileNameWithoutExtension(Filepath) & ".png"))
 
         ' Both bitmaps are disposed before DevIL reads the PNG, so the GDI+ hold on the source
         ' file ends here.

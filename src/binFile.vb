@@ -180,6 +180,7 @@ Public Class binFile
 
             binW.BaseStream.Seek(DataBlockPoint, SeekOrigin.Begin)
             binW.Write(DataBlockByte)
+            binW.Flush()
             If i = 0 Then
                 DataBlockLen(i) = FileLen(Application.StartupPath & "\tmp\" & "HD - HEADER")
             Else
