@@ -6,7 +6,7 @@ Imports Telerik.WinControls.UI
 ''' </summary>
 Public Class JobTests
 
-    Private ReadOnly Blocks As String() = {"0 - 1 - KTMDL", "1 - 1 - WE00", "2 - 2 - WE00"}
+    Private ReadOnly Blocks As String() = {"0 - 1 - WE00", "1 - 1 - KTMDL", "2 - 2 - WE00"}
 
     <Fact>
     Public Sub Start_RecreatesAnEmptyTmpFolder()
@@ -29,9 +29,9 @@ Public Class JobTests
         Assert.Equal(Blocks, ListOf(List))
         Assert.Equal(Packed, Mainform.ZlibNeed)
         Assert.Equal(Not Packed, File.Exists(Tmp & "\HHEADER"))
-        Assert.Equal(Data(Ktmdl, WE00(Dds(64, 32)), WE00(Dds(32, 32))).Take(44), File.ReadAllBytes(Tmp & "\HEADER"))
-        Assert.Equal(Ktmdl, File.ReadAllBytes(Tmp & "\0 - 1 - KTMDL"))
-        Assert.Equal(WE00(Dds(64, 32)), File.ReadAllBytes(Tmp & "\1 - 1 - WE00"))
+        Assert.Equal(Sample().Take(44), File.ReadAllBytes(Tmp & "\HEADER"))
+        Assert.Equal(Ktmdl, File.ReadAllBytes(Tmp & "\1 - 1 - KTMDL"))
+        Assert.Equal(WE00(Dds(64, 32)), File.ReadAllBytes(Tmp & "\0 - 1 - WE00"))
         Assert.Equal(Dds(32, 32), File.ReadAllBytes(Tmp & "\2 - 2 - WE00.dds"))
     End Sub
 
@@ -39,12 +39,12 @@ Public Class JobTests
     Public Sub Inspect_ShowsTypeSizeAndTexture()
         Using Form = OpenedForm(Sample(), False)
             Form.Texturebox.WaitOnLoad = True
-            Form.DataBlock_List.SelectedIndex = 1
+            Form.DataBlock_List.SelectedIndex = 0
             Assert.Equal("WE00", Form.txtBlockType.Text)
             Assert.Equal("8336 BYTE(S)", Form.txtBlockSize.Text)
             Assert.Equal(New Size(64, 32), Form.Texturebox.Image.Size)
 
-            Form.DataBlock_List.SelectedIndex = 0
+            Form.DataBlock_List.SelectedIndex = 1
             Assert.Equal("KTMDL", Form.txtBlockType.Text)
             Assert.Equal("64 BYTE(S)", Form.txtBlockSize.Text)
             Assert.Null(Form.Texturebox.Image)
@@ -54,7 +54,7 @@ Public Class JobTests
     <Fact>
     Public Sub Zoom_ScalesThePreview()
         Using Form = OpenedForm(Sample(), False)
-            Form.DataBlock_List.SelectedIndex = 1
+            Form.DataBlock_List.SelectedIndex = 0
             Form.TextureZoom.Value = 3
             Assert.Equal(New Size(256, 128), Form.Texturebox.Image.Size)
         End Using
@@ -65,22 +65,23 @@ Public Class JobTests
     <InlineData(True)>
     Public Sub HDProcess_RebuildsTheSelectedTexture(ByVal Packed As Boolean)
         Using Form = OpenedForm(Sample(), Packed)
-            Form.DataBlock_List.SelectedIndex = 1
+            Form.DataBlock_List.SelectedIndex = 0
             Form.spineditorWidth.Value = 256
             Form.spineditorHeight.Value = 128
             Assert.Equal(1, Answering(DialogResult.No, AddressOf Form.StartProcess.PerformClick))
         End Using
 
         Assert.Equal(Blocks, Reopen(Tmp & If(Packed, "\Final.zlib", "\Final"), Packed))
-        Dim Block As Byte() = File.ReadAllBytes(Tmp & "\1 - 1 - WE00")
+        Dim Block As Byte() = File.ReadAllBytes(Tmp & "\0 - 1 - WE00")
         Dim Texture As Byte() = Block.Skip(16).ToArray()
         Assert.Equal(WE00(Dds(64, 32)).Take(8), Block.Take(8))
         Assert.Equal(Texture.Length, BitConverter.ToInt32(Block, 8))
+        Assert.Equal(WE00(Dds(64, 32)).Skip(12).Take(4), Block.Skip(12).Take(4))
         Assert.Equal("DDS ", Text.Encoding.ASCII.GetString(Texture, 0, 4))
         Assert.Equal(128, BitConverter.ToInt32(Texture, 12))
         Assert.Equal(256, BitConverter.ToInt32(Texture, 16))
         Assert.Equal("DXT5", Text.Encoding.ASCII.GetString(Texture, 84, 4))
-        Assert.Equal(Ktmdl, File.ReadAllBytes(Tmp & "\0 - 1 - KTMDL"))
+        Assert.Equal(Ktmdl, File.ReadAllBytes(Tmp & "\1 - 1 - KTMDL"))
         Assert.Equal(Dds(32, 32), File.ReadAllBytes(Tmp & "\2 - 2 - WE00.dds"))
     End Sub
 
@@ -93,7 +94,7 @@ Public Class JobTests
         End Using
 
         Assert.Equal(Blocks, Reopen(Tmp & "\Final", False))
-        For Each Texture In {"\1 - 1 - WE00.dds", "\2 - 2 - WE00.dds"}
+        For Each Texture In {"\0 - 1 - WE00.dds", "\2 - 2 - WE00.dds"}
             Dim Bytes As Byte() = File.ReadAllBytes(Tmp & Texture)
             Assert.Equal(256, BitConverter.ToInt32(Bytes, 16))
             Assert.Equal("DXT5", Text.Encoding.ASCII.GetString(Bytes, 84, 4))
