@@ -214,13 +214,6 @@ Namespace Telerik.WinControls.UI
         Public ReadOnly Property RootElement As New RootRadElement
 
         Public Property HeaderText As String
-            Get
-                Return Text
-            End Get
-            Set(ByVal value As String)
-                Text = value
-            End Set
-        End Property
 
         Public Sub Init() Implements ISupportInitialize.BeginInit, ISupportInitialize.EndInit
         End Sub
