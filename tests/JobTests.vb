@@ -37,7 +37,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Inspect_ShowsTypeSizeAndTexture()
-        Using Form = OpenedForm(Sample(), False)
+        Using Form = OpenedForm(False)
             Form.Texturebox.WaitOnLoad = True
             Form.DataBlock_List.SelectedIndex = 0
             Assert.Equal("WE00", Form.txtBlockType.Text)
@@ -53,7 +53,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub Zoom_ScalesThePreview()
-        Using Form = OpenedForm(Sample(), False)
+        Using Form = OpenedForm(False)
             Form.DataBlock_List.SelectedIndex = 0
             Form.TextureZoom.Value = 3
             Assert.Equal(New Size(256, 128), Form.Texturebox.Image.Size)
@@ -64,7 +64,7 @@ Public Class JobTests
     <InlineData(False)>
     <InlineData(True)>
     Public Sub HDProcess_RebuildsTheSelectedTexture(ByVal Packed As Boolean)
-        Using Form = OpenedForm(Sample(), Packed)
+        Using Form = OpenedForm(Packed)
             Form.DataBlock_List.SelectedIndex = 0
             Form.spineditorWidth.Value = 256
             Form.spineditorHeight.Value = 128
@@ -87,7 +87,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub HDProcess_AllTextures_RebuildsEveryTexture()
-        Using Form = OpenedForm(Sample(), False)
+        Using Form = OpenedForm(False)
             Form.toggleAllTextures.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
             Form.spineditorWidth.Value = 256
             Answering(DialogResult.No, AddressOf Form.StartProcess.PerformClick)

@@ -43,7 +43,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub HDProcess_RefusesASizeOffMultiplesOfFourAndAModelBlock()
-        Using Form = OpenedForm(Sample(), False)
+        Using Form = OpenedForm(False)
             Form.DataBlock_List.SelectedIndex = 0
             Form.spineditorWidth.Value = 130
             Assert.Equal(1, Answering(DialogResult.OK, AddressOf Form.StartProcess.PerformClick))
