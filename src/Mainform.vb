@@ -233,7 +233,7 @@ Public Class Mainform
 
     Private Sub Mainform_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Disposing the tray icon removes it from the notification area when the form closes.
-        Notify.Icon.Dispose()
+        Notify.Dispose()
     End Sub
 
     Private Sub RadLiveTileElement4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadLiveTileElement4.Click

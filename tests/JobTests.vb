@@ -135,9 +135,12 @@ Public Class JobTests
     <Fact>
     Public Sub Close_DisposesTheTrayIconWithoutError()
         Dim Form As New Mainform
+        Dim TrayIconDisposed As Boolean
+        AddHandler Form.Notify.Disposed, Sub() TrayIconDisposed = True
         Form.Show()
         Form.Close()
         Assert.True(Form.IsDisposed)
+        Assert.True(TrayIconDisposed)
     End Sub
 
 End Class
