@@ -99,8 +99,9 @@ Public Class Mainform
             Exit Sub
         End If
 
-        Dim Textureimage As New Bitmap(IO.Path.GetFullPath(Application.StartupPath & "\tmp\" & DataBlock_List.SelectedItem.ToString & ".bmp"))
-        Texture.Zoom(Texturebox, Textureimage, TextureZoom.Value, Textureimage.Width, Textureimage.Height)
+        Using Textureimage As New Bitmap(IO.Path.GetFullPath(Application.StartupPath & "\tmp\" & DataBlock_List.SelectedItem.ToString & ".bmp"))
+            Texture.Zoom(Texturebox, Textureimage, TextureZoom.Value, Textureimage.Width, Textureimage.Height)
+        End Using
 
 
     End Sub
@@ -119,8 +120,9 @@ Public Class Mainform
             Exit Sub
         End If
 
-        Dim Textureimage As New Bitmap(IO.Path.GetFullPath(Application.StartupPath & "\tmp\" & DataBlock_List.SelectedItem.ToString & ".bmp"))
-        Texture.Zoom(Texturebox, Textureimage, TextureZoom.Value, Textureimage.Width, Textureimage.Height)
+        Using Textureimage As New Bitmap(IO.Path.GetFullPath(Application.StartupPath & "\tmp\" & DataBlock_List.SelectedItem.ToString & ".bmp"))
+            Texture.Zoom(Texturebox, Textureimage, TextureZoom.Value, Textureimage.Width, Textureimage.Height)
+        End Using
     End Sub
 
     Private Sub StartProcess_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartProcess.Click
@@ -139,8 +141,8 @@ Public Class Mainform
 
         ' These arrays are indexed by block position in the list. Slots for blocks that are not
         ' rebuilt stay Nothing.
-        Dim NewFiles(100) As String
-        Dim NewDdsFiles(100) As String
+        Dim NewFiles(DataBlock_List.Items.Count - 1) As String
+        Dim NewDdsFiles(DataBlock_List.Items.Count - 1) As String
         ' Holds every block name in list order, textures or not. It is passed whole to Genrate.
         Dim OldFiles(DataBlock_List.Items.Count - 1) As String
 
@@ -189,9 +191,9 @@ Public Class Mainform
 
                 OldFiles(i) = DataBlock_List.Items.Item(i).ToString
 
-                ' This tests the selected block, not block i. If the selection is not a WE00
-                ' block, the message shows on the first pass and nothing is generated.
-                If InStr(DataBlock_List.Items.Item(CurrentPos).ToString, "WE00") Then
+                ' This tests the selected block, not block i. If nothing is selected or the selection
+                ' is not a WE00 block, the message shows on the first pass and nothing is generated.
+                If CurrentPos >= 0 AndAlso InStr(DataBlock_List.Items.Item(CurrentPos).ToString, "WE00") Then
 
                     If i = CurrentPos Then
                         If System.IO.File.Exists(Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString & ".dds.bmp") Then

@@ -17,33 +17,37 @@ Public Class Manager
             Path = ""
         End If
 
-        With New OpenFileDialog
-            .Title = Title
-            .Filter = Filter
-            If .ShowDialog = DialogResult.OK Then
+        Using Dialog As New OpenFileDialog
+            With Dialog
+                .Title = Title
+                .Filter = Filter
+                If .ShowDialog = DialogResult.OK Then
 
-                If Copy = True Then
-                    If File.Exists(Path) Then
-                        File.Delete(Path)
+                    If Copy = True Then
+                        ' The chosen file is read before tmp is reset, since it may lie in tmp itself.
+                        Dim Chosen As Byte() = File.ReadAllBytes(.FileName)
+                        If File.Exists(Path) Then
+                            File.Delete(Path)
+                        End If
+
+                        If Directory.Exists(Application.StartupPath & "\tmp") Then
+                            Directory.Delete(Application.StartupPath & "\tmp", True)
+                            Directory.CreateDirectory(Application.StartupPath & "\tmp")
+                        Else
+                            Directory.CreateDirectory(Application.StartupPath & "\tmp")
+                        End If
+
+                        File.WriteAllBytes(Path, Chosen)
+
+                        Manager.Notify("File Successfully Opened",
+                                       5000,
+                                       ToolTipIcon.Info)
                     End If
 
-                    If Directory.Exists(Application.StartupPath & "\tmp") Then
-                        Directory.Delete(Application.StartupPath & "\tmp", True)
-                        Directory.CreateDirectory(Application.StartupPath & "\tmp")
-                    Else
-                        Directory.CreateDirectory(Application.StartupPath & "\tmp")
-                    End If
-
-                    FileCopy(.FileName, Path)
-
-                    Manager.Notify("File Successfully Opened",
-                                   5000,
-                                   ToolTipIcon.Info)
+                    Return True
                 End If
-
-                Return True
-            End If
-        End With
+            End With
+        End Using
         Return False
     End Function
 

@@ -42,6 +42,7 @@ Public Class Texture
 
         ' Zoom steps -3 to 3 scale the original size by 1/4, 1/3, 1/2, 1, 2, 3 and 4. A 512 x 256
         ' texture at -2 becomes 170 x 85. Any other value leaves the preview unchanged.
+        Dim OldImage As Image = PictureControl.Image
         Select Case ZoomFactor
 
 
@@ -53,6 +54,7 @@ Public Class Texture
                 NewGraph = Drawing.Graphics.FromImage(NewBMP)
 
                 NewGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph.Dispose()
 
                 PictureControl.Image = NewBMP
 
@@ -65,6 +67,7 @@ Public Class Texture
                 NewGraph1 = Drawing.Graphics.FromImage(NewBMP1)
 
                 NewGraph1.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph1.Dispose()
 
                 PictureControl.Image = NewBMP1
 
@@ -76,6 +79,7 @@ Public Class Texture
                 NewGraph5 = Drawing.Graphics.FromImage(NewBMP5)
 
                 NewGraph5.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph5.Dispose()
 
                 PictureControl.Image = NewBMP5
 
@@ -87,6 +91,7 @@ Public Class Texture
                 NewGraph4 = Drawing.Graphics.FromImage(NewBMP4)
 
                 NewGraph4.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph4.Dispose()
 
                 PictureControl.Image = NewBMP4
 
@@ -99,6 +104,7 @@ Public Class Texture
                 NewGraph2 = Drawing.Graphics.FromImage(NewBMP2)
 
                 NewGraph2.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph2.Dispose()
 
                 PictureControl.Image = NewBMP2
 
@@ -110,6 +116,7 @@ Public Class Texture
                 NewGraph3 = Drawing.Graphics.FromImage(NewBMP3)
 
                 NewGraph3.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph3.Dispose()
 
                 PictureControl.Image = NewBMP3
 
@@ -122,10 +129,13 @@ Public Class Texture
                 NewGraph6 = Drawing.Graphics.FromImage(NewBMP6)
 
                 NewGraph6.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph6.Dispose()
 
                 PictureControl.Image = NewBMP6
         End Select
 
+        ' The replaced preview is released; an unchanged one stays.
+        If Not PictureControl.Image Is OldImage Then OldImage.Dispose()
     End Function
 
     ''' <summary>

@@ -31,6 +31,8 @@ Public Class binFile
             binR.Close()
             Explore(CStr(Path.GetDirectoryName(Filepath) & "\" & "tmp"), Listbox, False)
             
+        Else
+            binR.Close()
         End If
 
     End Function

@@ -42,7 +42,7 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub HDProcess_RefusesASizeOffMultiplesOfFourAndAModelBlock()
+    Public Sub HDProcess_RefusesASizeOffMultiplesOfFourAModelBlockAndNoSelection()
         Using Form = OpenedForm(False)
             Form.DataBlock_List.SelectedIndex = 0
             Form.spineditorWidth.Value = 130
@@ -54,6 +54,23 @@ Public Class RuleTests
             Assert.Equal(2, Answering(DialogResult.No, AddressOf Form.StartProcess.PerformClick))
             Assert.False(File.Exists(Tmp & "\Final"))
         End Using
+
+        Using Form = OpenedForm(False, Data(Ktmdl))
+            Assert.Equal(-1, Form.DataBlock_List.SelectedIndex)
+            Assert.Equal(2, Answering(DialogResult.No, AddressOf Form.StartProcess.PerformClick))
+            Assert.False(File.Exists(Tmp & "\Final"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HDProcess_RebuildsATextureBehindMoreThanAHundredBlocks()
+        Using Form = OpenedForm(False, Data(Enumerable.Repeat(Ktmdl, 101).Concat({WE00(Dds(8, 8))}).ToArray()))
+            Form.DataBlock_List.SelectedIndex = 101
+            Answering(DialogResult.No, AddressOf Form.StartProcess.PerformClick)
+        End Using
+
+        Assert.Equal("101 - 1 - WE00", Reopen(Tmp & "\Final", False).Last())
+        Assert.Equal(128, BitConverter.ToInt32(File.ReadAllBytes(Tmp & "\101 - 1 - WE00.dds"), 16))
     End Sub
 
 End Class
