@@ -18,7 +18,7 @@ Public Class binFile
             ws.Winsar_UnPack(Filepath)
             ' Explore is given the path with ".unzlib" added, so the unpacked data must be at that
             ' path.
-            Explore(CStr(Filepath & ".unzlib"), Listbox, True)
+            Explore(Filepath & ".unzlib", Listbox, True)
         ElseIf Zlibed = 22272 Then
             Mainform.ZlibNeed = False
 
@@ -29,7 +29,7 @@ Public Class binFile
             Unzlibed = binR.ReadBytes(FileLen(Filepath) - 16)
             File.WriteAllBytes(Path.GetDirectoryName(Filepath) & "\" & "tmp", Unzlibed)
             binR.Close()
-            Explore(CStr(Path.GetDirectoryName(Filepath) & "\" & "tmp"), Listbox, False)
+            Explore(Path.GetDirectoryName(Filepath) & "\" & "tmp", Listbox, False)
             
         Else
             binR.Close()
@@ -44,8 +44,8 @@ Public Class binFile
         binR.BaseStream.Seek(0, SeekOrigin.Begin)
         ' The count is a single byte, so there can be at most 255 table entries.
         DataBlockCount = binR.ReadByte
-        Dim Blockint As Integer = 0
-        Dim Blockpointer As Integer = 0
+        Dim WE00Count As Integer = 0
+        Dim KTMDLCount As Integer = 0
         Dim KTMDLFound As Boolean = False
         Dim WE00Found As Boolean = False
 
@@ -67,15 +67,12 @@ Public Class binFile
                             ' Each kind has its own counter. "3 - 2 - WE00" means table entry 3
                             ' and the second WE00 block, and this name is both the file name and
                             ' the list text.
-                            Blockpointer += 1
+                            KTMDLCount += 1
                             KTMDLFound = True
                         Case 808469847
-                            Blockint += 1
+                            WE00Count += 1
                             WE00Found = True
                     End Select
-                    'CountLen
-                    binR.BaseStream.Seek(8 + i * 12, SeekOrigin.Begin)
-                    Dim BlcokLen As Integer = binR.ReadInt32
 
                     'First DataBlock = HEADER
                     If i = 0 Then 'header
@@ -96,41 +93,41 @@ Public Class binFile
                         ' Block 0 is read from byte 0, so HEADER also holds the offset table.
                         binR.BaseStream.Seek(0, SeekOrigin.Begin)
                         Dim Headerb As Byte()
-                        Headerb = binR.ReadBytes(BlcokLen)
+                        Headerb = binR.ReadBytes(DataBlockPos)
 
                         File.WriteAllBytes(Path.GetDirectoryName(Filepath) & "\" & "HEADER", Headerb)
                     End If
                     ' A block ends where the next entry's offset points. For the last entry, or
                     ' when the next offset is 0, it ends at end of file.
                     binR.BaseStream.Seek(8 + (i + 1) * 12, SeekOrigin.Begin)
-                    Dim BlockLen2 As Integer = binR.ReadInt32
+                    Dim NextBlockPos As Integer = binR.ReadInt32
 
-                    If BlockLen2 = 0 Or i = DataBlockCount - 1 Then
-                        BlockLen2 = FileLen(Filepath)
+                    If NextBlockPos = 0 Or i = DataBlockCount - 1 Then
+                        NextBlockPos = FileLen(Filepath)
                     End If
 
-                    binR.BaseStream.Seek(BlcokLen, SeekOrigin.Begin)
+                    binR.BaseStream.Seek(DataBlockPos, SeekOrigin.Begin)
 
                     Dim DataBlock As Byte()
-                    DataBlock = binR.ReadBytes(BlockLen2 - BlcokLen)
+                    DataBlock = binR.ReadBytes(NextBlockPos - DataBlockPos)
 
                     If KTMDLFound = True Then
 
-                        File.WriteAllBytes(Path.GetDirectoryName(Filepath) & "\" & i & " - " & Blockpointer & " - " & "KTMDL", DataBlock)
-                        Listbox.Items.Add(i & " - " & Blockpointer & " - " & "KTMDL")
+                        File.WriteAllBytes(Path.GetDirectoryName(Filepath) & "\" & i & " - " & KTMDLCount & " - " & "KTMDL", DataBlock)
+                        Listbox.Items.Add(i & " - " & KTMDLCount & " - " & "KTMDL")
                     ElseIf WE00Found = True Then
-                        File.WriteAllBytes(Path.GetDirectoryName(Filepath) & "\" & i & " - " & Blockint & " - " & "WE00", DataBlock)
-                        Listbox.Items.Add(i & " - " & Blockint & " - " & "WE00")
+                        File.WriteAllBytes(Path.GetDirectoryName(Filepath) & "\" & i & " - " & WE00Count & " - " & "WE00", DataBlock)
+                        Listbox.Items.Add(i & " - " & WE00Count & " - " & "WE00")
                         'WE00 Extract
 
-                        Dim binR2 As BinaryReader = New BinaryReader(File.Open(Path.GetDirectoryName(Filepath) & "\" & i & " - " & Blockint & " - " & "WE00", FileMode.Open))
+                        Dim binR2 As BinaryReader = New BinaryReader(File.Open(Path.GetDirectoryName(Filepath) & "\" & i & " - " & WE00Count & " - " & "WE00", FileMode.Open))
 
                         ' The 16-byte WE00 header is skipped and the rest is saved as the .dds.
                         binR2.BaseStream.Seek(16, SeekOrigin.Begin)
 
-                        Dim DataBlock2 As Byte()
-                        DataBlock2 = binR2.ReadBytes(FileLen(Path.GetDirectoryName(Filepath) & "\" & i & " - " & Blockint & " - " & "WE00"))
-                        File.WriteAllBytes(Path.GetDirectoryName(Filepath) & "\" & i & " - " & Blockint & " - " & "WE00" & ".dds", DataBlock2)
+                        Dim DdsData As Byte()
+                        DdsData = binR2.ReadBytes(FileLen(Path.GetDirectoryName(Filepath) & "\" & i & " - " & WE00Count & " - " & "WE00"))
+                        File.WriteAllBytes(Path.GetDirectoryName(Filepath) & "\" & i & " - " & WE00Count & " - " & "WE00" & ".dds", DdsData)
                         binR2.Close()
 
                     End If
@@ -160,11 +157,11 @@ Public Class binFile
 
         'write all DataBlock
         Dim DataBlockPoint As Long = 0
-        Dim DataBlockLen(DataBlock.Length - 1) As Long
+        Dim DataBlockOffset(DataBlock.Length - 1) As Long
         For i As Integer = 0 To DataBlock.Length - 1
             Dim DataBlockByte As Byte()
-            If InStr(DataBlock(i).ToString, "WE00") Then
-                DataBlockByte = File.ReadAllBytes(CStr(HD_WE00(i)))
+            If InStr(DataBlock(i), "WE00") Then
+                DataBlockByte = File.ReadAllBytes(HD_WE00(i))
                 'Update OLD BIN
 
                 Dim binW1 As BinaryWriter = New BinaryWriter(File.Open(Application.StartupPath & "\tmp\" & "HD - HEADER", FileMode.Open))
@@ -172,10 +169,10 @@ Public Class binFile
                 ' This is the Int32 four bytes after block i's offset. It is set to the DDS size
                 ' plus 16, so a 65,664-byte DDS gives 65,680.
                 binW1.BaseStream.Seek(12 + i * 12, SeekOrigin.Begin)
-                binW1.Write(Convert.ToInt32(FileLen(CStr(HD_DDS(i))) + 16))
+                binW1.Write(Convert.ToInt32(FileLen(HD_DDS(i)) + 16))
                 binW1.Close()
             Else
-                DataBlockByte = File.ReadAllBytes(Application.StartupPath & "\tmp\" & DataBlock(i).ToString)
+                DataBlockByte = File.ReadAllBytes(Application.StartupPath & "\tmp\" & DataBlock(i))
             End If
 
             Dim binW As BinaryWriter = New BinaryWriter(File.Open(Filepath, FileMode.OpenOrCreate))
@@ -184,45 +181,45 @@ Public Class binFile
             binW.Write(DataBlockByte)
             binW.Flush()
             If i = 0 Then
-                DataBlockLen(i) = FileLen(Application.StartupPath & "\tmp\" & "HD - HEADER")
+                DataBlockOffset(i) = FileLen(Application.StartupPath & "\tmp\" & "HD - HEADER")
             Else
                 ' This is the block's start in the body plus the header length. A 256-byte header
                 ' and a block at body byte 1,000 give 1,256.
-                DataBlockLen(i) = FileLen(Filepath) - DataBlockByte.Length + DataBlockLen(0)
+                DataBlockOffset(i) = FileLen(Filepath) - DataBlockByte.Length + DataBlockOffset(0)
             End If
             DataBlockPoint = DataBlockPoint + DataBlockByte.Length
             binW.Close()
         Next
 
-        Dim DataBlockByte2 As Byte()
+        Dim Body As Byte()
         ' The body is read back before the header is written over the start of the file.
-        DataBlockByte2 = File.ReadAllBytes(Filepath)
+        Body = File.ReadAllBytes(Filepath)
 
-        Dim Real_Header As Byte()
+        Dim FileHeader As Byte()
         If Zlib = False Then
-            Real_Header = File.ReadAllBytes(Application.StartupPath & "\tmp\" & "HHEADER")
+            FileHeader = File.ReadAllBytes(Application.StartupPath & "\tmp\" & "HHEADER")
         End If
-        Dim Fake_Header As Byte()
-        Fake_Header = File.ReadAllBytes(Application.StartupPath & "\tmp\" & "HD - HEADER")
+        Dim DataHeader As Byte()
+        DataHeader = File.ReadAllBytes(Application.StartupPath & "\tmp\" & "HD - HEADER")
 
         'write header
         Dim binW2 As BinaryWriter = New BinaryWriter(File.Open(Filepath, FileMode.Open))
         binW2.BaseStream.Seek(0, SeekOrigin.Begin)
         ' Without compression, the 16 saved bytes come first, so the table moves to 24 + i * 12.
         If Zlib = False Then
-            binW2.Write(Real_Header)
+            binW2.Write(FileHeader)
 
             binW2.BaseStream.Seek(16, SeekOrigin.Begin)
         End If
 
-        binW2.Write(Fake_Header)
+        binW2.Write(DataHeader)
         If Zlib = False Then
-            binW2.BaseStream.Seek(Fake_Header.Length + 16, SeekOrigin.Begin)
+            binW2.BaseStream.Seek(DataHeader.Length + 16, SeekOrigin.Begin)
         Else
-            binW2.BaseStream.Seek(Fake_Header.Length, SeekOrigin.Begin)
+            binW2.BaseStream.Seek(DataHeader.Length, SeekOrigin.Begin)
         End If
 
-        binW2.Write(DataBlockByte2)
+        binW2.Write(Body)
         For i As Integer = 0 To DataBlock.Length - 1
             If Zlib = False Then
                 binW2.BaseStream.Seek(24 + i * 12, SeekOrigin.Begin)
@@ -230,7 +227,7 @@ Public Class binFile
                 binW2.BaseStream.Seek(8 + i * 12, SeekOrigin.Begin)
             End If
 
-            binW2.Write(Convert.ToInt32(DataBlockLen(i)))
+            binW2.Write(Convert.ToInt32(DataBlockOffset(i)))
         Next
 
         binW2.Close()
