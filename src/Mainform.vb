@@ -133,7 +133,7 @@ Public Class Mainform
         ' Width and height must both be multiples of 4. For example, 130 leaves 2 and is rejected,
         ' while 256 passes. The spin editors step by 128 from 128 to 4096, but a typed value can
         ' land between steps.
-        If WidthMod <> 0 Or HeightMod <> 0 Or (WidthMod <> 0 And HeightMod <> 0) Then
+        If WidthMod <> 0 Or HeightMod <> 0 Then
             MsgBox("Invalid size for texture", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -141,8 +141,8 @@ Public Class Mainform
 
         ' These arrays are indexed by block position in the list. Slots for blocks that are not
         ' rebuilt stay Nothing.
-        Dim NewFiles(DataBlock_List.Items.Count - 1) As String
         Dim NewDdsFiles(DataBlock_List.Items.Count - 1) As String
+        Dim NewWE00Files(DataBlock_List.Items.Count - 1) As String
         ' Holds every block name in list order, textures or not. It is passed whole to Genrate.
         Dim OldFiles(DataBlock_List.Items.Count - 1) As String
 
@@ -164,15 +164,15 @@ Public Class Mainform
                     ' converted first and its result is used instead.
                     If System.IO.File.Exists(Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString & ".dds.bmp") Then
 
-                        NewFiles(i) = Texture.HD_DDSGenerator(Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString & ".dds.bmp", _
+                        NewDdsFiles(i) = Texture.HD_DDSGenerator(Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString & ".dds.bmp", _
                                                               Int(spineditorWidth.Value), Int(spineditorHeight.Value))
 
-                        NewDdsFiles(i) = binFile.Genrate(NewFiles(i), Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString)
+                        NewWE00Files(i) = binFile.Genrate(NewDdsFiles(i), Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString)
 
                     Else
                         Dim Final_File As String = Texture.Convert(Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString & ".dds", True, False, False)
-                        NewFiles(i) = Texture.HD_DDSGenerator(Final_File, Int(spineditorWidth.Value), Int(spineditorHeight.Value))
-                        NewDdsFiles(i) = binFile.Genrate(NewFiles(i), Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString)
+                        NewDdsFiles(i) = Texture.HD_DDSGenerator(Final_File, Int(spineditorWidth.Value), Int(spineditorHeight.Value))
+                        NewWE00Files(i) = binFile.Genrate(NewDdsFiles(i), Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString)
                     End If
 
                 End If
@@ -180,7 +180,7 @@ Public Class Mainform
 
             ' Generation runs whether or not the user chose to save. Only the save dialog depends
             ' on SaveFile.
-            Dim FinalName As String = binFile.Genrate(Application.StartupPath & "\tmp\Final", OldFiles, NewDdsFiles, NewFiles, SaveFile, ZlibNeed)
+            Dim FinalName As String = binFile.Genrate(Application.StartupPath & "\tmp\Final", OldFiles, NewWE00Files, NewDdsFiles, SaveFile, ZlibNeed)
             If SaveFile Then Manager.Save("SAVE FILE", "Binary File (*.bin)|*.bin", FinalName)
 
 
@@ -198,15 +198,15 @@ Public Class Mainform
                     If i = CurrentPos Then
                         If System.IO.File.Exists(Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString & ".dds.bmp") Then
 
-                            NewFiles(i) = Texture.HD_DDSGenerator(Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString & ".dds.bmp", _
+                            NewDdsFiles(i) = Texture.HD_DDSGenerator(Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString & ".dds.bmp", _
                                                                   Int(spineditorWidth.Value), Int(spineditorHeight.Value))
 
-                            NewDdsFiles(i) = binFile.Genrate(NewFiles(i), Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString)
+                            NewWE00Files(i) = binFile.Genrate(NewDdsFiles(i), Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString)
 
                         Else
                             Dim Final_File As String = Texture.Convert(Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString & ".dds", True, False, False)
-                            NewFiles(i) = Texture.HD_DDSGenerator(Final_File, Int(spineditorWidth.Value), Int(spineditorHeight.Value))
-                            NewDdsFiles(i) = binFile.Genrate(NewFiles(i), Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString)
+                            NewDdsFiles(i) = Texture.HD_DDSGenerator(Final_File, Int(spineditorWidth.Value), Int(spineditorHeight.Value))
+                            NewWE00Files(i) = binFile.Genrate(NewDdsFiles(i), Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString)
                         End If
 
 
@@ -214,8 +214,8 @@ Public Class Mainform
                         ' Other WE00 blocks pass their existing .dds and block paths, so they go
                         ' into the rebuild unchanged.
                         If InStr(DataBlock_List.Items.Item(i).ToString, "WE00") Then
-                            NewFiles(i) = Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString & ".dds"
-                            NewDdsFiles(i) = Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString
+                            NewDdsFiles(i) = Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString & ".dds"
+                            NewWE00Files(i) = Application.StartupPath & "\tmp\" & DataBlock_List.Items.Item(i).ToString
                         End If
 
                     End If
@@ -227,8 +227,8 @@ Public Class Mainform
             Next
 
 
-            Dim FileSepname As String = binFile.Genrate(Application.StartupPath & "\tmp\Final", OldFiles, NewDdsFiles, NewFiles, SaveFile, ZlibNeed)
-            If SaveFile Then Manager.Save("SAVE FILE", "Binary File (*.bin)|*.bin", FileSepname)
+            Dim FinalName As String = binFile.Genrate(Application.StartupPath & "\tmp\Final", OldFiles, NewWE00Files, NewDdsFiles, SaveFile, ZlibNeed)
+            If SaveFile Then Manager.Save("SAVE FILE", "Binary File (*.bin)|*.bin", FinalName)
 
         End If
     End Sub
