@@ -11,34 +11,16 @@ Public Class Texture
     Public Shared Function Zoom(ByVal PictureControl As PictureBox,
                                 ByVal Image As Image, _
                                 ByVal ZoomFactor As Double,
-                                ByVal Texture_Width_Old As String,
-                                ByVal Texture_Height_Old As String)
+                                ByVal Texture_Width_Old As Integer,
+                                ByVal Texture_Height_Old As Integer)
 
-        ' Errors do not stop this method: a failing step is passed over. A zero size (width "3" at
-        ' -3 gives Int(0.75) = 0) or a non-numeric size leaves the new bitmap as Nothing, so the
-        ' preview is set to Nothing and the box goes empty.
+        ' Errors do not stop this method: a failing step is passed over. A zero size (width 3 at -3
+        ' gives Int(0.75) = 0) leaves the new bitmap as Nothing, so the preview is set to Nothing
+        ' and the box goes empty.
         On Error Resume Next
 
         Dim NewGraph As Drawing.Graphics
         Dim NewBMP As Drawing.Bitmap
-
-        Dim NewGraph5 As Drawing.Graphics
-        Dim NewBMP5 As Drawing.Bitmap
-
-        Dim NewGraph4 As Drawing.Graphics
-        Dim NewBMP4 As Drawing.Bitmap
-
-        Dim NewGraph3 As Drawing.Graphics
-        Dim NewBMP3 As Drawing.Bitmap
-
-        Dim NewGraph2 As Drawing.Graphics
-        Dim NewBMP2 As Drawing.Bitmap
-
-        Dim NewGraph1 As Drawing.Graphics
-        Dim NewBMP1 As Drawing.Bitmap
-
-        Dim NewGraph6 As Drawing.Graphics
-        Dim NewBMP6 As Drawing.Bitmap
 
         ' Zoom steps -3 to 3 scale the original size by 1/4, 1/3, 1/2, 1, 2, 3 and 4. A 512 x 256
         ' texture at -2 becomes 170 x 85. Any other value leaves the preview unchanged.
@@ -60,78 +42,78 @@ Public Class Texture
 
 
             Case -2
-                NewBMP1 = New Drawing.Bitmap(Image, _
+                NewBMP = New Drawing.Bitmap(Image, _
                                             Int(Texture_Width_Old / 3), _
                                             Int(Texture_Height_Old / 3))
 
-                NewGraph1 = Drawing.Graphics.FromImage(NewBMP1)
+                NewGraph = Drawing.Graphics.FromImage(NewBMP)
 
-                NewGraph1.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                NewGraph1.Dispose()
+                NewGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph.Dispose()
 
-                PictureControl.Image = NewBMP1
+                PictureControl.Image = NewBMP
 
             Case -1
-                NewBMP5 = New Drawing.Bitmap(Image, _
-                                              Int(Texture_Width_Old / 2), _
-                                              Int(Texture_Height_Old / 2))
+                NewBMP = New Drawing.Bitmap(Image, _
+                                            Int(Texture_Width_Old / 2), _
+                                            Int(Texture_Height_Old / 2))
 
-                NewGraph5 = Drawing.Graphics.FromImage(NewBMP5)
+                NewGraph = Drawing.Graphics.FromImage(NewBMP)
 
-                NewGraph5.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                NewGraph5.Dispose()
+                NewGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph.Dispose()
 
-                PictureControl.Image = NewBMP5
+                PictureControl.Image = NewBMP
 
             Case 0
-                NewBMP4 = New Drawing.Bitmap(Image, _
-                                             Int(Texture_Width_Old), _
-                                             Int(Texture_Height_Old))
+                NewBMP = New Drawing.Bitmap(Image, _
+                                            Texture_Width_Old, _
+                                            Texture_Height_Old)
 
-                NewGraph4 = Drawing.Graphics.FromImage(NewBMP4)
+                NewGraph = Drawing.Graphics.FromImage(NewBMP)
 
-                NewGraph4.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                NewGraph4.Dispose()
+                NewGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph.Dispose()
 
-                PictureControl.Image = NewBMP4
+                PictureControl.Image = NewBMP
 
             Case 1
 
-                NewBMP2 = New Drawing.Bitmap(Image, _
-                                            Int(Texture_Width_Old * 2), _
-                                            Int(Texture_Height_Old * 2))
+                NewBMP = New Drawing.Bitmap(Image, _
+                                            Texture_Width_Old * 2, _
+                                            Texture_Height_Old * 2)
 
-                NewGraph2 = Drawing.Graphics.FromImage(NewBMP2)
+                NewGraph = Drawing.Graphics.FromImage(NewBMP)
 
-                NewGraph2.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                NewGraph2.Dispose()
+                NewGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph.Dispose()
 
-                PictureControl.Image = NewBMP2
+                PictureControl.Image = NewBMP
 
             Case 2
-                NewBMP3 = New Drawing.Bitmap(Image, _
-                                              Int(Texture_Width_Old * 3), _
-                                              Int(Texture_Height_Old * 3))
+                NewBMP = New Drawing.Bitmap(Image, _
+                                            Texture_Width_Old * 3, _
+                                            Texture_Height_Old * 3)
 
-                NewGraph3 = Drawing.Graphics.FromImage(NewBMP3)
+                NewGraph = Drawing.Graphics.FromImage(NewBMP)
 
-                NewGraph3.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                NewGraph3.Dispose()
+                NewGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph.Dispose()
 
-                PictureControl.Image = NewBMP3
+                PictureControl.Image = NewBMP
 
             Case 3
 
-                NewBMP6 = New Drawing.Bitmap(Image, _
-                                             Int(Texture_Width_Old * 4), _
-                                             Int(Texture_Height_Old * 4))
+                NewBMP = New Drawing.Bitmap(Image, _
+                                            Texture_Width_Old * 4, _
+                                            Texture_Height_Old * 4)
 
-                NewGraph6 = Drawing.Graphics.FromImage(NewBMP6)
+                NewGraph = Drawing.Graphics.FromImage(NewBMP)
 
-                NewGraph6.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                NewGraph6.Dispose()
+                NewGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                NewGraph.Dispose()
 
-                PictureControl.Image = NewBMP6
+                PictureControl.Image = NewBMP
         End Select
 
         ' The replaced preview is released; an unchanged one stays.
@@ -197,17 +179,17 @@ Public Class Texture
                                            ByVal Width As Integer,
                                            ByVal Height As Integer)
 
-        Dim Alpha As New Bitmap(Path.GetFullPath(Filepath))
-        Dim Beta As New Bitmap(Alpha, Width, Height)
+        Dim Source As New Bitmap(Path.GetFullPath(Filepath))
+        Dim Resized As New Bitmap(Source, Width, Height)
 
-        Beta.Save(Path.GetFullPath(Application.StartupPath & _
-                  "\tmp\" & _
-                  Path.GetFileNameWithoutExtension(Filepath) & ".png"))
+        Resized.Save(Path.GetFullPath(Application.StartupPath & _
+                     "\tmp\" & _
+                     Path.GetFileNameWithoutExtension(Filepath) & ".png"))
 
         ' Both bitmaps are disposed before DevIL reads the PNG, so the GDI+ hold on the source
         ' file ends here.
-        Beta.Dispose()
-        Alpha.Dispose()
+        Resized.Dispose()
+        Source.Dispose()
 
         ' DevIL loads the PNG from memory: the file's bytes and their count are passed in.
         Il.ilLoadL(Il.IL_PNG, _
